@@ -7,6 +7,23 @@ Public Class Form1Tests
         Return form
     End Function
 
+    Private Shared Function NewFolder() As String
+        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>Runs one tick of Form1's timer with the clock frozen at the given time.</summary>
+    Private Shared Sub Tick(form As Form1, frozenAt As String)
+        Dim clock = Environment.GetEnvironmentVariable("FAKETIME_TIMESTAMP_FILE")
+        File.WriteAllText(clock, frozenAt)
+        Try
+            GetType(Form1).GetMethod("Timer1_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form.Timer1, EventArgs.Empty})
+        Finally
+            File.WriteAllText(clock, "+0")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StartShowsTheClockEverySecondAndNoFolder()
         Using form = OpenForm("")
@@ -66,6 +83,38 @@ Public Class Form1Tests
             form.CheckBox27.Checked = False
             Assert.False(form.CheckBox29.Checked Or form.CheckBox35.Checked)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TickedHourIsRecordedAndSavedAsWav()
+        Dim folder = NewFolder()
+        Using form = OpenForm(folder)
+            form.CheckBox30.Checked = True
+            form.CheckBox8.Checked = True
+            Tick(form, "2026-12-14 07:00:00")
+            Assert.Equal("Status: Recording 121426_0700.wav", form.Label3.Text)
+            Tick(form, "2026-12-14 07:58:30")
+            Assert.Equal("Status: Completed 121426_0700.wav", form.Label3.Text)
+        End Using
+        Dim wav = File.ReadAllBytes(Path.Combine(folder, "121426_0700.wav"))
+        Assert.Equal("RIFFWAVEfmt ", Encoding.ASCII.GetString(wav, 0, 4) + Encoding.ASCII.GetString(wav, 8, 8))
+        Assert.Equal({1S, 2S}, {BitConverter.ToInt16(wav, 20), BitConverter.ToInt16(wav, 22)})
+        Assert.Equal({44100, 176400}, {BitConverter.ToInt32(wav, 24), BitConverter.ToInt32(wav, 28)})
+        Assert.Equal({4S, 16S}, {BitConverter.ToInt16(wav, 32), BitConverter.ToInt16(wav, 34)})
+        Assert.Equal(wav.Length - 44, BitConverter.ToInt32(wav, 40))
+    End Sub
+
+    <Fact>
+    Public Sub UntickedDayRecordsNothing()
+        Dim folder = NewFolder()
+        Using form = OpenForm(folder)
+            form.CheckBox31.Checked = True
+            form.CheckBox8.Checked = True
+            Tick(form, "2026-12-14 07:00:00")
+            Tick(form, "2026-12-14 07:58:30")
+            Assert.Equal("Status: ", form.Label3.Text)
+        End Using
+        Assert.Empty(Directory.GetFiles(folder))
     End Sub
 
 End Class
