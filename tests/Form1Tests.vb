@@ -105,6 +105,22 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub TakeIsSavedAsMp3WhenAsked()
+        Dim folder = NewFolder()
+        Using form = OpenForm(folder)
+            form.CheckBox30.Checked = True
+            form.CheckBox8.Checked = True
+            form.CheckBox28.Checked = True
+            Tick(form, "2026-12-14 07:00:00")
+            Threading.Thread.Sleep(1000)
+            Tick(form, "2026-12-14 07:58:30")
+            Assert.Equal("MP3 File: " + folder + "\121426_0700.mp3 saved.", form.Label11.Text)
+        End Using
+        Assert.Equal({Path.Combine(folder, "121426_0700.mp3")}, Directory.GetFiles(folder))
+        Assert.True(New FileInfo(Path.Combine(folder, "121426_0700.mp3")).Length > 0)
+    End Sub
+
+    <Fact>
     Public Sub UntickedDayRecordsNothing()
         Dim folder = NewFolder()
         Using form = OpenForm(folder)
