@@ -24,6 +24,20 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Ticks the given day and "7 - 8 AM", then runs the ticks at 07:00:00 and, after the given
+    ''' real pause, at 07:58:30 on Monday 2026-12-14. Returns Label3's text between the two.
+    ''' </summary>
+    Private Shared Function RunSevenAm(form As Form1, day As CheckBox, pauseMilliseconds As Integer) As String
+        day.Checked = True
+        form.CheckBox8.Checked = True
+        Tick(form, "2026-12-14 07:00:00")
+        Dim status = form.Label3.Text
+        Threading.Thread.Sleep(pauseMilliseconds)
+        Tick(form, "2026-12-14 07:58:30")
+        Return status
+    End Function
+
     <Fact>
     Public Sub StartShowsTheClockEverySecondAndNoFolder()
         Using form = OpenForm("")
@@ -89,11 +103,7 @@ Public Class Form1Tests
     Public Sub TickedHourIsRecordedAndSavedAsWav()
         Dim folder = NewFolder()
         Using form = OpenForm(folder)
-            form.CheckBox30.Checked = True
-            form.CheckBox8.Checked = True
-            Tick(form, "2026-12-14 07:00:00")
-            Assert.Equal("Status: Recording 121426_0700.wav", form.Label3.Text)
-            Tick(form, "2026-12-14 07:58:30")
+            Assert.Equal("Status: Recording 121426_0700.wav", RunSevenAm(form, form.CheckBox30, 0))
             Assert.Equal("Status: Completed 121426_0700.wav", form.Label3.Text)
         End Using
         Dim wav = File.ReadAllBytes(Path.Combine(folder, "121426_0700.wav"))
@@ -108,12 +118,8 @@ Public Class Form1Tests
     Public Sub TakeIsSavedAsMp3WhenAsked()
         Dim folder = NewFolder()
         Using form = OpenForm(folder)
-            form.CheckBox30.Checked = True
-            form.CheckBox8.Checked = True
             form.CheckBox28.Checked = True
-            Tick(form, "2026-12-14 07:00:00")
-            Threading.Thread.Sleep(1000)
-            Tick(form, "2026-12-14 07:58:30")
+            RunSevenAm(form, form.CheckBox30, 1000)
             Assert.Equal("MP3 File: " + folder + "\121426_0700.mp3 saved.", form.Label11.Text)
         End Using
         Assert.Equal({Path.Combine(folder, "121426_0700.mp3")}, Directory.GetFiles(folder))
@@ -124,10 +130,7 @@ Public Class Form1Tests
     Public Sub UntickedDayRecordsNothing()
         Dim folder = NewFolder()
         Using form = OpenForm(folder)
-            form.CheckBox31.Checked = True
-            form.CheckBox8.Checked = True
-            Tick(form, "2026-12-14 07:00:00")
-            Tick(form, "2026-12-14 07:58:30")
+            RunSevenAm(form, form.CheckBox31, 0)
             Assert.Equal("Status: ", form.Label3.Text)
         End Using
         Assert.Empty(Directory.GetFiles(folder))
