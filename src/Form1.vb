@@ -21,6 +21,9 @@ Public Class Form1
     Private TimeNow As String = ""
     Private HourMinutes As String = ""
     Private DayOK As String = "No"
+    Private ThisTick As Date
+    Private LastTick As Date
+    Private Recording As Boolean = False
 
 
     Private Sub CheckBox25_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox25.CheckedChanged
@@ -80,7 +83,7 @@ Public Class Form1
     End Sub
 
     Private Sub SetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SetupToolStripMenuItem.Click
-        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         SaveLocation = FolderBrowserDialog1.SelectedPath
         My.Settings.SaveFolder = SaveLocation
         My.Settings.Save()
@@ -104,21 +107,24 @@ Public Class Form1
         TodayCode = Format(Now, "MMddyy")
         HourCode = Now.ToString("HH") + "00"
         FileName = TodayCode + "_" + HourCode
+        ThisTick = Now
 
     End Sub
 
     ''' <summary>
-    ''' Runs every 1000 ms. A start or stop fires only when a tick formats to exactly that HH:mm:ss,
-    ''' so a tick has to land inside that second.
+    ''' Runs every 1000 ms. A start or stop fires on the first tick at or after its HH:mm:ss, so a
+    ''' tick that comes late, or a second that no tick lands in, doesn't miss it.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
-        ' Day names follow the current culture, so the comparisons below only match where it
-        ' yields English names.
-        DayToday = Date.Now.ToString("dddd")
+        LastTick = ThisTick
+        ThisTick = Now
+        ' Day names and the date code are English and Gregorian in any culture, as the comparisons
+        ' below and the file names expect.
+        DayToday = Date.Now.ToString("dddd", Globalization.CultureInfo.InvariantCulture)
         TimeNow = Date.Now.ToString("HH:mm:ss")
         HourCode = Now.ToString("HH") + "00"
-        TodayCode = Format(Now, "MMddyy")
+        TodayCode = Now.ToString("MMddyy", Globalization.CultureInfo.InvariantCulture)
         HourMinutes = Date.Now.ToString("mm")
         ' At 07:58:30, for example, HourCode is "0700", so the take is named MMddyy_0700.wav after
         ' the hour it began in.
@@ -151,174 +157,182 @@ Public Class Form1
         ' CheckBox1 is the midnight hour and CheckBoxN covers hour N-1. Each take runs from :00:00
         ' to :58:30, which is 58.5 minutes. That leaves 90 seconds for saving and conversion
         ' before the next hour opens the alias again.
-        If DayOK = "Yes" And CheckBox1.Checked = True And TimeNow = "00:00:00" Then
+        If DayOK = "Yes" And CheckBox1.Checked = True And Due("00:00:00") Then
             RecordHour()
         End If
-        ' The stop needs the day and hour boxes to still be ticked at this moment. If either is
-        ' cleared during the take, no stop runs for it.
-        If DayOK = "Yes" And CheckBox1.Checked = True And TimeNow = "00:58:30" Then
+        ' A stop runs for the take that is open, even if its day or hour box was cleared during it.
+        If Recording And Due("00:58:30") Then
             StopRecording()
         End If
-        If DayOK = "Yes" And CheckBox2.Checked = True And TimeNow = "01:00:00" Then
+        If DayOK = "Yes" And CheckBox2.Checked = True And Due("01:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox2.Checked = True And TimeNow = "01:58:30" Then
+        If Recording And Due("01:58:30") Then
             StopRecording()
         End If
-        If DayOK = "Yes" And CheckBox3.Checked = True And TimeNow = "02:00:00" Then
+        If DayOK = "Yes" And CheckBox3.Checked = True And Due("02:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox3.Checked = True And TimeNow = "02:58:30" Then
+        If Recording And Due("02:58:30") Then
             StopRecording()
         End If
-        If DayOK = "Yes" And CheckBox4.Checked = True And TimeNow = "03:00:00" Then
+        If DayOK = "Yes" And CheckBox4.Checked = True And Due("03:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox4.Checked = True And TimeNow = "03:58:30" Then
+        If Recording And Due("03:58:30") Then
             StopRecording()
         End If
-        If DayOK = "Yes" And CheckBox5.Checked = True And TimeNow = "04:00:00" Then
+        If DayOK = "Yes" And CheckBox5.Checked = True And Due("04:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox5.Checked = True And TimeNow = "04:58:30" Then
-            StopRecording()
-        End If
-
-        If DayOK = "Yes" And CheckBox6.Checked = True And TimeNow = "05:00:00" Then
-            RecordHour()
-        End If
-        If DayOK = "Yes" And CheckBox6.Checked = True And TimeNow = "05:58:30" Then
+        If Recording And Due("04:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox7.Checked = True And TimeNow = "06:00:00" Then
+        If DayOK = "Yes" And CheckBox6.Checked = True And Due("05:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox7.Checked = True And TimeNow = "06:58:30" Then
+        If Recording And Due("05:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox8.Checked = True And TimeNow = "07:00:00" Then
+        If DayOK = "Yes" And CheckBox7.Checked = True And Due("06:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox8.Checked = True And TimeNow = "07:58:30" Then
+        If Recording And Due("06:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox9.Checked = True And TimeNow = "08:00:00" Then
+        If DayOK = "Yes" And CheckBox8.Checked = True And Due("07:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox9.Checked = True And TimeNow = "08:58:30" Then
+        If Recording And Due("07:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox10.Checked = True And TimeNow = "09:00:00" Then
+        If DayOK = "Yes" And CheckBox9.Checked = True And Due("08:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox10.Checked = True And TimeNow = "09:58:30" Then
+        If Recording And Due("08:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox11.Checked = True And TimeNow = "10:00:00" Then
+        If DayOK = "Yes" And CheckBox10.Checked = True And Due("09:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox11.Checked = True And TimeNow = "10:58:30" Then
+        If Recording And Due("09:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox12.Checked = True And TimeNow = "11:00:00" Then
+        If DayOK = "Yes" And CheckBox11.Checked = True And Due("10:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox12.Checked = True And TimeNow = "11:58:30" Then
+        If Recording And Due("10:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox13.Checked = True And TimeNow = "12:00:00" Then
+        If DayOK = "Yes" And CheckBox12.Checked = True And Due("11:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox13.Checked = True And TimeNow = "12:58:30" Then
+        If Recording And Due("11:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox14.Checked = True And TimeNow = "13:00:00" Then
+        If DayOK = "Yes" And CheckBox13.Checked = True And Due("12:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox14.Checked = True And TimeNow = "13:58:30" Then
+        If Recording And Due("12:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox15.Checked = True And TimeNow = "14:00:00" Then
+        If DayOK = "Yes" And CheckBox14.Checked = True And Due("13:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox15.Checked = True And TimeNow = "14:58:30" Then
+        If Recording And Due("13:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox16.Checked = True And TimeNow = "15:00:00" Then
+        If DayOK = "Yes" And CheckBox15.Checked = True And Due("14:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox16.Checked = True And TimeNow = "15:58:30" Then
+        If Recording And Due("14:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox17.Checked = True And TimeNow = "16:00:00" Then
+        If DayOK = "Yes" And CheckBox16.Checked = True And Due("15:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox17.Checked = True And TimeNow = "16:58:30" Then
+        If Recording And Due("15:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox18.Checked = True And TimeNow = "17:00:00" Then
+        If DayOK = "Yes" And CheckBox17.Checked = True And Due("16:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox18.Checked = True And TimeNow = "17:58:30" Then
+        If Recording And Due("16:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox19.Checked = True And TimeNow = "18:00:00" Then
+        If DayOK = "Yes" And CheckBox18.Checked = True And Due("17:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox19.Checked = True And TimeNow = "18:58:30" Then
+        If Recording And Due("17:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox20.Checked = True And TimeNow = "19:00:00" Then
+        If DayOK = "Yes" And CheckBox19.Checked = True And Due("18:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox20.Checked = True And TimeNow = "19:58:30" Then
+        If Recording And Due("18:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox21.Checked = True And TimeNow = "20:00:00" Then
+        If DayOK = "Yes" And CheckBox20.Checked = True And Due("19:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox21.Checked = True And TimeNow = "20:58:30" Then
+        If Recording And Due("19:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox22.Checked = True And TimeNow = "21:00:00" Then
+        If DayOK = "Yes" And CheckBox21.Checked = True And Due("20:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox22.Checked = True And TimeNow = "21:58:30" Then
+        If Recording And Due("20:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox23.Checked = True And TimeNow = "22:00:00" Then
+        If DayOK = "Yes" And CheckBox22.Checked = True And Due("21:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox23.Checked = True And TimeNow = "22:58:30" Then
+        If Recording And Due("21:58:30") Then
             StopRecording()
         End If
 
-        If DayOK = "Yes" And CheckBox24.Checked = True And TimeNow = "23:00:00" Then
+        If DayOK = "Yes" And CheckBox23.Checked = True And Due("22:00:00") Then
             RecordHour()
         End If
-        If DayOK = "Yes" And CheckBox24.Checked = True And TimeNow = "23:58:30" Then
+        If Recording And Due("22:58:30") Then
+            StopRecording()
+        End If
+
+        If DayOK = "Yes" And CheckBox24.Checked = True And Due("23:00:00") Then
+            RecordHour()
+        End If
+        If Recording And Due("23:58:30") Then
             StopRecording()
         End If
 
 
     End Sub
+
+    ''' <summary>
+    ''' True when the clock passed the given HH:mm:ss after the last tick and by this one.
+    ''' </summary>
+    Private Function Due(time As String) As Boolean
+        Dim moment = ThisTick.Date + TimeSpan.Parse(time)
+        If moment > ThisTick Then moment = moment.AddDays(-1)
+        Return moment > LastTick
+    End Function
 
     ''' <summary>
     ''' Monday to Friday maps to CheckBox30 through CheckBox34, and unticking clears all five.
@@ -361,6 +375,11 @@ Public Class Form1
             ' open returns an error code here.
             Dim rc = mciSendString("open new type waveaudio alias capture", Nothing, 0, 0)
             Console.WriteLine(rc)
+            If rc <> 0 Then
+                Label3.Text = "Status: Could not record " + FileName
+                Exit Sub
+            End If
+            Recording = True
 
             ' This must follow open and come before record. Alignment 4 is 2 channels × 2 bytes,
             ' so 44100 × 4 = 176,400 bytes a second, about 619 MB for a 3,510-second take.
@@ -370,27 +389,37 @@ Public Class Form1
             rc = mciSendString("record capture", Nothing, 0, 0)
             Console.WriteLine(rc)
 
-            ' This line is also reached when an MCI call failed, since those errors are return
-            ' codes that are only printed to the console.
-            Label3.Text = "Status: Recording " + FileName
+            If rc = 0 Then
+                Label3.Text = "Status: Recording " + FileName
+            Else
+                Label3.Text = "Status: Could not record " + FileName
+            End If
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try
     End Sub
 
     Private Sub StopRecording()
+        ' Only a WAV that was saved is converted.
+        Dim saved = False
         Try
             ' Save must come before close, which releases the device and its recorded data.
             ' SaveLocation already ends in a backslash, and the quotes keep paths with spaces
             ' whole.
             Dim rc = mciSendString("save capture """ + SaveLocation + FileName + """", Nothing, 0, 0)
+            saved = rc = 0
             rc = mciSendString("close capture", Nothing, 0, 0)
-            Label3.Text = "Status: Completed " + FileName
+            Recording = False
+            If saved Then
+                Label3.Text = "Status: Completed " + FileName
+            Else
+                Label3.Text = "Status: Could not save " + FileName
+            End If
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try
 
-        If CheckBox28.Checked = True Then
+        If CheckBox28.Checked = True And saved Then
             Dim destFolder As String
             Dim wavFile As String
             Dim mp3File As String
@@ -400,12 +429,20 @@ Public Class Form1
             ' This uses the same date and hour codes as FileName, so the MP3 shares the WAV's base
             ' name.
             mp3File = TodayCode + "_" + HourCode + ".mp3"
-            arguments = " -i """ + destFolder + wavFile + """ """ + destFolder + mp3File + """"
-            ' WaitForExit holds the UI thread, so no ticks run until ffmpeg ends. The WAV it reads
-            ' is deleted only after that.
-            Process.Start("c:\ffmpeg\ffmpeg.exe", arguments).WaitForExit()
-            My.Computer.FileSystem.DeleteFile(destFolder + wavFile)
-            Label11.Text = "MP3 File: " + destFolder + mp3File + " saved."
+            arguments = " -n -i """ + destFolder + wavFile + """ """ + destFolder + mp3File + """"
+            ' Ticks go on while ffmpeg runs, so a long conversion doesn't hold up the next hour's
+            ' start. With -n ffmpeg fails rather than wait to be asked to overwrite an MP3, and the
+            ' WAV is deleted only when ffmpeg succeeded.
+            Dim converter = Process.Start("c:\ffmpeg\ffmpeg.exe", arguments)
+            Do Until converter.WaitForExit(100)
+                Application.DoEvents()
+            Loop
+            If converter.ExitCode = 0 Then
+                My.Computer.FileSystem.DeleteFile(destFolder + wavFile)
+                Label11.Text = "MP3 File: " + destFolder + mp3File + " saved."
+            Else
+                Label11.Text = "MP3 File: " + destFolder + mp3File + " not saved."
+            End If
         End If
     End Sub
 

@@ -1,5 +1,8 @@
 Public Class Form1Tests
 
+    ''' <summary>The stand-in's MCI, through which a test holds the device that Form1 uses.</summary>
+    Private Declare Function mciSendString Lib "winmm.dll" (command As String, buffer As StringBuilder, bufferSize As Integer, hwndCallback As IntPtr) As Integer
+
     Private Shared Function OpenForm(folder As String) As Form1
         Global.AirChecker.My.MySettings.Default.SaveFolder = folder
         Dim form As New Form1()
@@ -14,9 +17,9 @@ Public Class Form1Tests
     End Function
 
     ''' <summary>Runs one tick of Form1's timer with the clock frozen at the given time.</summary>
-    Private Shared Sub Tick(form As Form1, frozenAt As String)
+    Private Shared Sub Tick(form As Form1, frozenAt As Date)
         Dim clock = Environment.GetEnvironmentVariable("FAKETIME_TIMESTAMP_FILE")
-        File.WriteAllText(clock, frozenAt)
+        File.WriteAllText(clock, frozenAt.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture))
         Try
             GetType(Form1).GetMethod("Timer1_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form.Timer1, EventArgs.Empty})
         Finally
@@ -25,16 +28,19 @@ Public Class Form1Tests
     End Sub
 
     ''' <summary>
-    ''' Ticks the given day and "7 - 8 AM", then runs the ticks at 07:00:00 and, after the given
-    ''' real pause, at 07:58:30 on Monday 2026-12-14. Returns Label3's text between the two.
+    ''' Ticks the given day and "7 - 8 AM", then runs the ticks at 06:59:59, at 07:00:00 and, after
+    ''' the given step, at 07:58:30 on Monday 2026-12-14, the last two the given seconds late.
+    ''' Returns Label3's text after the 07:00:00 tick.
     ''' </summary>
-    Private Shared Function RunSevenAm(form As Form1, day As CheckBox, pauseMilliseconds As Integer) As String
+    Private Shared Function RunSevenAm(form As Form1, day As CheckBox, Optional meanwhile As Action = Nothing, Optional late As Integer = 0) As String
         day.Checked = True
         form.CheckBox8.Checked = True
-        Tick(form, "2026-12-14 07:00:00")
+        Dim seven = #12/14/2026 7:00:00 AM#
+        Tick(form, seven.AddSeconds(-1))
+        Tick(form, seven.AddSeconds(late))
         Dim status = form.Label3.Text
-        Threading.Thread.Sleep(pauseMilliseconds)
-        Tick(form, "2026-12-14 07:58:30")
+        meanwhile?.Invoke()
+        Tick(form, seven.AddSeconds(3510 + late))
         Return status
     End Function
 
@@ -73,6 +79,20 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub CancelledSetFolderKeepsTheStoredFolder()
+        Using form = OpenForm("/tmp/air")
+            Dim closer As New Timer With {.Interval = 500}
+            AddHandler closer.Tick, Sub()
+                                        closer.Stop()
+                                        Application.OpenForms.Cast(Of Form)().Single(Function(open) open IsNot form).Close()
+                                    End Sub
+            closer.Start()
+            form.SetupToolStripMenuItem.PerformClick()
+            Assert.Equal("/tmp/air", Global.AirChecker.My.MySettings.Default.SaveFolder)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SelectAllTicksAndClearsEveryHour()
         Using form = OpenForm("")
             Dim hours = Enumerable.Range(1, 24).Select(Function(n) CType(form.Panel1.Controls("CheckBox" & n), CheckBox)).ToList()
@@ -103,7 +123,7 @@ Public Class Form1Tests
     Public Sub TickedHourIsRecordedAndSavedAsWav()
         Dim folder = NewFolder()
         Using form = OpenForm(folder)
-            Assert.Equal("Status: Recording 121426_0700.wav", RunSevenAm(form, form.CheckBox30, 0))
+            Assert.Equal("Status: Recording 121426_0700.wav", RunSevenAm(form, form.CheckBox30))
             Assert.Equal("Status: Completed 121426_0700.wav", form.Label3.Text)
         End Using
         Dim wav = File.ReadAllBytes(Path.Combine(folder, "121426_0700.wav"))
@@ -115,11 +135,58 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub TakeRunsItsHourThroughLateTicksAndUntickedBoxes()
+        Dim folder = NewFolder()
+        Using form = OpenForm(folder)
+            Dim untick = Sub()
+                             form.CheckBox8.Checked = False
+                             form.CheckBox30.Checked = False
+                         End Sub
+            Assert.Equal("Status: Recording 121426_0700.wav", RunSevenAm(form, form.CheckBox30, untick, 2))
+            Assert.Equal("Status: Completed 121426_0700.wav", form.Label3.Text)
+        End Using
+        Assert.True(File.Exists(Path.Combine(folder, "121426_0700.wav")))
+    End Sub
+
+    <Fact>
+    Public Sub TakeIsRecordedUnderAThaiCulture()
+        Dim folder = NewFolder()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("th-TH")
+        Try
+            Using form = OpenForm(folder)
+                RunSevenAm(form, form.CheckBox30)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.True(File.Exists(Path.Combine(folder, "121426_0700.wav")))
+    End Sub
+
+    <Fact>
+    Public Sub BusyDeviceAndFailedSaveAreShown()
+        Using form = OpenForm(NewFolder())
+            mciSendString("open new type waveaudio alias capture", Nothing, 0, IntPtr.Zero)
+            Try
+                Assert.Equal("Status: Could not record 121426_0700.wav", RunSevenAm(form, form.CheckBox30))
+            Finally
+                mciSendString("close capture", Nothing, 0, IntPtr.Zero)
+            End Try
+        End Using
+        Dim folder = NewFolder()
+        Using form = OpenForm(folder)
+            form.CheckBox28.Checked = True
+            RunSevenAm(form, form.CheckBox30, Sub() Directory.Delete(folder))
+            Assert.Equal("Status: Could not save 121426_0700.wav", form.Label3.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TakeIsSavedAsMp3WhenAsked()
         Dim folder = NewFolder()
         Using form = OpenForm(folder)
             form.CheckBox28.Checked = True
-            RunSevenAm(form, form.CheckBox30, 1000)
+            RunSevenAm(form, form.CheckBox30, Sub() Threading.Thread.Sleep(1000))
             Assert.Equal("MP3 File: " + folder + "\121426_0700.mp3 saved.", form.Label11.Text)
         End Using
         Assert.Equal({Path.Combine(folder, "121426_0700.mp3")}, Directory.GetFiles(folder))
@@ -127,10 +194,23 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub FailedConversionKeepsTheWav()
+        Dim folder = NewFolder()
+        File.WriteAllText(Path.Combine(folder, "121426_0700.mp3"), "older")
+        Using form = OpenForm(folder)
+            form.CheckBox28.Checked = True
+            RunSevenAm(form, form.CheckBox30)
+            Assert.Equal("MP3 File: " + folder + "\121426_0700.mp3 not saved.", form.Label11.Text)
+        End Using
+        Assert.True(File.Exists(Path.Combine(folder, "121426_0700.wav")))
+        Assert.Equal("older", File.ReadAllText(Path.Combine(folder, "121426_0700.mp3")))
+    End Sub
+
+    <Fact>
     Public Sub UntickedDayRecordsNothing()
         Dim folder = NewFolder()
         Using form = OpenForm(folder)
-            RunSevenAm(form, form.CheckBox31, 0)
+            RunSevenAm(form, form.CheckBox31)
             Assert.Equal("Status: ", form.Label3.Text)
         End Using
         Assert.Empty(Directory.GetFiles(folder))
